@@ -1,0 +1,424 @@
+Public Class Form10
+
+    Public Sub New()
+        MyBase.New()
+
+        'この呼び出しは Windows フォーム デザイナで必要です。
+        InitializeComponent()
+
+        'InitializeComponent() 呼び出しの後で初期化処理を追加します。
+
+    End Sub
+
+    Private Sub Form10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        'ページが立ち上がったときの初期設定をする
+
+        Dim i As Integer
+        Dim t As Double
+
+        Label10.BackColor = Color.White
+        Label10.ForeColor = Color.Red
+        Label10.Text = _
+         "  " + vbLf + _
+         " １．私の勝率指定 " & vbLf & _
+         " ２．持ち点指定" & vbLf & _
+         "  " + vbLf + _
+         "  " + vbLf + _
+         " ３．シミュレーション開始を押す " & vbLf + _
+         " 　　 " & vbLf + _
+         "  " + vbLf + _
+         "  " + vbLf + _
+         "  "
+
+        t = 0.1
+        Do Until t > 0.4
+            ' Rounding hides the error that builds up from adding 0.1 or 0.01 over and over.
+            ListBox1.Items.Add(Math.Round(t, 2))
+            t = t + 0.1
+        Loop
+        ListBox1.Items.Add(0.45)
+        t = 0.46
+        Do Until t > 0.55
+            ListBox1.Items.Add(Math.Round(t, 2))
+            t = t + 0.01
+        Loop
+        ListBox1.Text = 0.49
+
+
+        i = 2
+        Do Until i > 10
+            ListBox2.Items.Add(i)
+            i = i + 1
+        Loop
+        i = 15
+        Do Until i > 50
+            ListBox2.Items.Add(i)
+            i = i + 5
+        Loop
+        ListBox2.Text = 10
+    End Sub
+
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        'メニューへの戻り
+
+        frm9.BringToFront()
+        frm9.Show()
+
+    End Sub
+
+    Private Sub Label4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label4.Click
+
+    End Sub
+
+    Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
+        'ポピアから私の勝率を設定する、
+
+        Dim myprob As Double
+
+        myprob = ListBox1.Text
+        Label4.Text = "私の勝率 =" + ListBox1.Text
+        ' The opponent's rate is the complement; the Text value is converted to Double implicitly.
+        Label5.Text = "敵の勝率 =" & (1 - myprob)
+
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        'シミュレーションスタート
+        Dim prob As Double
+        Dim pbx1, pbx2 As System.Drawing.Point
+        Dim ans As Double
+        Dim bx, by As Integer
+        Dim total As Integer
+
+        Dim shoji, kounum As Integer
+        Dim p, bth As Integer
+        Dim t, a As Double
+
+        Dim txt As String
+        Dim X, Y As Integer
+
+        Dim sppiter, tphead, thead As Integer
+        Dim uy, ux As Double
+
+        Dim myprob2 As Double
+        Dim pp As Pen
+        Dim sfont As System.Drawing.Font                    '文字列に対応する変数を宣言
+        Dim g As System.Drawing.Graphics                    '描画オブジェクトに対応する変数を宣言
+        Dim bs As SolidBrush
+        Dim brc As Color
+        Dim r As System.Random
+        Dim sep As Integer
+        Dim cbits As Object
+
+        'まず描画オブジェクトを作成
+        cbits = PictureBox1
+        g = cbits.creategraphics
+
+
+        pp = New Pen(Color.Black, 1)
+        sfont = New Font("MS UI Gothic", 12)
+        bs = New SolidBrush(Color.Blue)
+
+        '背景色でクリア
+
+        r = New System.Random '新しい乱数の発生源
+        g.Clear(cbits.backcolor)
+
+
+        Boxw = cbits.Width
+        Boxh = cbits.Height
+
+        xo = 0.1 * Boxw
+        yo = Boxh * 0.2
+        xl = Boxw * 0.8
+        yl = Boxh * 0.6
+
+        prob = ListBox1.Text
+        myprob2 = 1.0 - prob
+        shoji = ListBox2.Text
+
+        kounum = shoji - 1
+
+        ux = xl / 2.0 / shoji
+        ' The fair case is handled apart because 1 - 2*prob would be zero.
+        If prob = 0.5 Then
+            uy = 10 * yl / (shoji * shoji)
+        Else
+            ' The vertical step is scaled from the expected game length, shoji*shoji for a fair
+            ' game and shoji/|1-2p| otherwise, so one screen holds about a tenth of it. Example:
+            ' shoji 10 and p 0.5 give 100 expected steps, so 10 rows fit on a screen.
+            uy = 10 * yl / Math.Abs(shoji / (1 - 2 * prob))
+        End If
+        myget = shoji
+        ' Starting total at 10000 makes the axes get drawn before the first step.
+        total = 10000
+        Randomize()
+
+        p = 0
+        pp = New Pen(Color.Black, 1)
+        bs = New SolidBrush(Color.Blue)
+        Do
+            ' A player is ruined when the score reaches 0 or twice the starting score; both
+            ' players start with shoji.
+            If (myget <= 0 Or myget >= 2 * shoji) Then Exit Do
+
+
+            ' When the trail reaches the bottom, the chart is cleared and the trail starts again
+            ' from the top.
+            If total * uy > yl Then
+                g.Clear(cbits.backcolor)
+
+                pbx1 = New Point(xo, yo)
+                pbx2 = New Point(xo + Xl, yo)
+                g.DrawLine(pp, pbx1, pbx2)
+                X = xo - 20
+                Y = yo - 20
+                txt = "私の破滅"
+                g.DrawString(txt, sfont, bs, X, Y)
+                X = xo + Xl * 0.4
+                txt = "持ち点の位置"
+                g.DrawString(txt, sfont, bs, X, Y)
+                X = xo + Xl * 0.9
+                txt = "敵の破滅"
+                g.DrawString(txt, sfont, bs, X, Y)
+
+                pbx2 = New Point(xo, yo + yl)
+                g.DrawLine(pp, pbx1, pbx2)
+                X = xo - xo * 0.5
+                Y = yo + yl + 3
+                txt = "経過時間"
+                g.DrawString(txt, sfont, bs, X, Y)
+
+                pbx1 = New Point(xo + xl, yo)
+                pbx2 = New Point(xo + xl, yo + yl)
+                g.DrawLine(pp, pbx1, pbx2)
+
+                pp = New Pen(Color.Blue, 1)
+
+                pbx1 = New Point(xo + xl / 2, yo)
+                pbx2 = New Point(xo + xl / 2, yo + yl)
+                g.DrawLine(pp, pbx1, pbx2)
+
+                pp = New Pen(Color.Black, 1)
+
+                For sppiter = 1 To 2 * shoji
+                    pbx1 = New Point(xo + sppiter * Ux, yo)
+                    pbx2 = New Point(xo + sppiter * Ux, yo - 3)
+                    g.DrawLine(pp, pbx1, pbx2)
+                Next
+
+                total = 0
+
+            End If
+
+            a = r.NextDouble()
+
+            ' NextDouble returns a value in [0,1), so a win comes with probability prob.
+            If a <= prob Then
+                myget = myget + 1
+
+            Else
+                myget = myget - 1
+            End If
+
+            total = total + 1
+
+            ' ux = xl/2/shoji maps scores 0 to 2*shoji onto width xl. Example: a width of 538
+            ' gives xl 430.4, and shoji 10 gives ux 21.52.
+            bx = xo + myget * ux
+            by = yo + total * uy
+
+            g.FillRectangle(bs, bx, by, 2, 2)
+            ' Each step pauses 100 ms on the UI thread so the walk can be followed step by step.
+            System.Threading.Thread.Sleep(100)
+
+            p = p + 1
+        Loop
+
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        'スタート
+
+        Dim brc As Color
+
+        Dim pp As Pen
+
+
+        ' The arrays hold indices 0 to 200. The largest listed score is 50, so indices up to
+        ' 2*shoji stay inside them.
+        Dim tventeki(200), tventeki2(200), stventeki(200) As Double
+        Dim sfont As System.Drawing.Font                    '文字列に対応する変数を宣言
+        Dim g As System.Drawing.Graphics                    '描画オブジェクトに対応する変数を宣言
+
+
+        Dim bs As SolidBrush
+
+        Dim sep, kk As Integer
+        Dim uprob As Double
+        Dim pbx1, pbx2 As System.Drawing.Point
+        Dim totalpp, totalmp, totalss, totalrest As Double
+        Dim yo2, xo2 As Integer, txt As String
+        Dim yuk As Double
+        Dim tcolo As Color
+        Dim pph, ppt As Integer
+        Dim shoji As Integer
+        Dim xl2, yl2 As Double
+        Dim Ssx, Ssy, Ssx2, sseh As Integer
+        Dim cbits As Object
+
+        'まず描画オブジェクトを作成
+        cbits = PictureBox2
+        g = cbits.creategraphics
+
+        pp = New Pen(Color.Black, 1)
+        sfont = New Font("MS UI Gothic", 12)
+        bs = New SolidBrush(Color.Blue)
+
+        Label10.BackColor = Color.Black
+        Label10.ForeColor = Color.Yellow
+        Label10.Text = _
+        "  " + vbLf + _
+         " 期待値で状態を分解 " & vbLf + " " & vbLf + _
+         " 指示画面で展開回数を指定 " & vbLf + _
+        " 状態を展開して、残存状態が " & vbLf + _
+         " 少なくなると停止 " & vbLf + _
+         "  " + vbLf + _
+         "  " + vbLf + _
+         "  " + vbLf + "  "
+        '背景色でクリア
+        g.Clear(cbits.backcolor)
+
+        Boxh = cbits.Height
+        Boxw = cbits.width
+        xo = Boxw * 0.5
+        yo = Boxh * 0.2
+        xl = Boxw * 0.4
+        yl = Boxh * 0.6
+
+
+        uprob = ListBox1.Text
+        yuk = 1 - uprob
+        shoji = ListBox2.Text
+        kk = shoji - 1
+
+        For sep = 0 To 200  '待ち合い行列を初期化
+
+            tventeki(sep) = 0
+            tventeki2(sep) = 0
+
+        Next
+
+        totalpp = 1000.0
+        ' All 1000 units start at the middle position, shoji.
+        tventeki(shoji) = totalpp
+        totalrest = totalpp
+        totalss = 0
+        totalmp = 0
+
+        pp = New Pen(Color.Black, 1)
+        bs = New SolidBrush(Color.Blue)
+        ' Stop once the mass still in play falls below 10% of the starting 1000, that is below
+        ' 100.
+        Do While totalrest > 0.1 * totalpp
+
+
+            g.Clear(cbits.backcolor)
+
+
+            pbx1 = New Point(xo - xl, Boxh - yo)
+            pbx2 = New Point(xo + xl, Boxh - yo)
+            g.DrawLine(pp, pbx1, pbx2)
+            xo2 = (xo + xl) - xl * 0.8
+            yo2 = Boxh - (yo) + 10
+            txt = "存在位置"
+            g.DrawString(txt, sfont, bs, xo2, yo2)
+
+
+            pbx1 = New Point(xo, Boxh - yo)
+            pbx2 = New Point(xo, Boxh - (yo + yl))
+            g.DrawLine(pp, pbx1, pbx2)
+            xo2 = (xo)
+            yo2 = Boxh - (yo + yl) - 15
+            txt = "存在確率"
+            g.DrawString(txt, sfont, bs, xo2, yo2)
+
+
+            UnitY = yl
+            UnitX = xl / shoji
+
+            For ppt = 0 To 2 * kk
+                stventeki(ppt) = tventeki(ppt) / totalpp
+            Next
+
+            brc = Color.Black
+
+            For pph = 0 To 2 * kk
+
+
+                ' Bars are centred on the starting score at xo, and UnitX = xl/shoji lets 2*shoji
+                ' positions span 2*xl. Example: a width of 661 gives xl 264.4, and shoji 10 gives
+                ' UnitX 26.44.
+                Ssx = xo + (pph - shoji) * UnitX - UnitX * 0.3
+                Ssy = Boxh - yo
+                Ssx2 = xo + (pph - shoji) * UnitX + UnitX * 0.3
+                ' UnitY equals yl, so a fraction of 1 fills the whole axis height. Bars grow
+                ' upward because the height is subtracted from Boxh.
+                sseh = Boxh - (yo + stventeki(pph) * UnitY)
+                Call stickbox(g, Ssx, Ssy, Ssx2, sseh, brc)
+            Next
+
+            ' Win rates use only the absorbed mass, divided by its sum. The guard avoids dividing
+            ' by zero before any mass is absorbed.
+            If totalss > 0 Or totalmp > 0 Then
+
+                Label6.Text = "私の勝率= " & Math.Round(totalmp / (totalmp + totalss), 3)
+                Label7.Text = "敵の勝率= " & Math.Round(totalss / (totalmp + totalss), 3)
+
+            End If
+            ' The dialog blocks until it is closed, and only then is Ahead read as the number of
+            ' steps for this round.
+            frm11.BringToFront()
+            frm11.ShowDialog()
+            For sep = 1 To Ahead
+                For ppt = 0 To 2 * shoji
+
+                    tventeki2(ppt) = 0
+
+                Next
+
+                ' Only inner positions spread. Positions 0 and 2*shoji absorb: mass that lands
+                ' there is counted once below, then drops out because tventeki2 is cleared on the
+                ' next step.
+                For ppt = 1 To 2 * shoji - 1
+
+                    tventeki2(ppt - 1) = tventeki2(ppt - 1) + tventeki(ppt) * yuk
+
+                    tventeki2(ppt + 1) = tventeki2(ppt + 1) + tventeki(ppt) * uprob
+
+                Next
+
+                For ppt = 0 To 2 * shoji
+
+                    tventeki(ppt) = tventeki2(ppt)
+
+                Next
+
+                ' Only mass that was just absorbed is added. The ends never spread, so no mass is
+                ' counted twice.
+                totalss = totalss + tventeki2(0)
+                totalmp = totalmp + tventeki2(2 * shoji)
+            Next
+            totalrest = 0
+
+
+            For ppt = 1 To 2 * kk
+
+                totalrest = totalrest + tventeki(ppt)
+            Next
+
+        Loop
+
+    End Sub
+End Class
