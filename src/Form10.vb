@@ -348,13 +348,13 @@ Public Class Form10
             UnitY = yl
             UnitX = xl / shoji
 
-            For ppt = 0 To 2 * kk
+            For ppt = 0 To 2 * shoji
                 stventeki(ppt) = tventeki(ppt) / totalpp
             Next
 
             brc = Color.Black
 
-            For pph = 0 To 2 * kk
+            For pph = 0 To 2 * shoji
 
 
                 ' Bars are centred on the starting score at xo, and UnitX = xl/shoji lets 2*shoji
@@ -413,7 +413,7 @@ Public Class Form10
             totalrest = 0
 
 
-            For ppt = 1 To 2 * kk
+            For ppt = 1 To 2 * shoji - 1
 
                 totalrest = totalrest + tventeki(ppt)
             Next

@@ -43,4 +43,55 @@ Public Class RuinTests
                 End Sub)
     End Sub
 
+    ''' <summary>
+    ''' Presses 方程式解視覚化 and answers the step dialog through its own list and button each time
+    ''' Form10 shows it; returns how many rounds asked for steps.
+    ''' </summary>
+    Private Shared Function Spread(ByVal f As Form10, ByVal steps As Integer) As Integer
+        Dim rounds As Integer = 0
+        Dim answer As New Timer()
+        answer.Interval = 20
+        AddHandler answer.Tick, Sub()
+                                    Dim d As Form11 = frm11
+                                    If d.Visible Then
+                                        rounds += 1
+                                        d.ListBox1.Text = steps
+                                        d.Button1.PerformClick()
+                                    End If
+                                End Sub
+        answer.Start()
+        f.Button2.PerformClick()
+        answer.Dispose()
+        Return rounds
+    End Function
+
+    <Fact>
+    Sub FairGameSpreadEndsWithEvenWinRates()
+        RunMain(Sub()
+                    Dim f As Form10 = OpenForm10()
+                    f.ListBox1.Text = 0.5
+                    f.ListBox2.Text = 2
+                    ' One step a round: the mass in play halves every second round, and falls below a
+                    ' tenth of 1000 in round 8, with 62.5 left.
+                    Assert.Equal(8, Spread(f, 1))
+                    Assert.Equal(1, Ahead)
+                    Assert.Equal(0.5, Shown(f.Label6))
+                    Assert.Equal(0.5, Shown(f.Label7))
+                End Sub)
+    End Sub
+
+    <Fact>
+    Sub UnfairGameWinRateFollowsTheRuinFormula()
+        RunMain(Sub()
+                    Dim f As Form10 = OpenForm10()
+                    f.ListBox1.Text = 0.45
+                    f.ListBox2.Text = 3
+                    Spread(f, 1)
+                    Dim r As Double = 0.55 / 0.45
+                    Assert.Equal(Math.Round(1 / (1 + r ^ 3), 3), Shown(f.Label6))
+                    Assert.True(Shown(f.Label6) < 0.5)
+                    Assert.Equal(1.0, Shown(f.Label6) + Shown(f.Label7), 10)
+                End Sub)
+    End Sub
+
 End Class
