@@ -13,9 +13,6 @@ Public Class Form10
     Private Sub Form10_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'ページが立ち上がったときの初期設定をする
 
-        Dim i As Integer
-        Dim t As Double
-
         Label10.BackColor = Color.White
         Label10.ForeColor = Color.Red
         Label10.Text = _
@@ -30,32 +27,7 @@ Public Class Form10
          "  " + vbLf + _
          "  "
 
-        t = 0.1
-        Do Until t > 0.4
-            ' Rounding hides the error that builds up from adding 0.1 or 0.01 over and over.
-            ListBox1.Items.Add(Math.Round(t, 2))
-            t = t + 0.1
-        Loop
-        ListBox1.Items.Add(0.45)
-        t = 0.46
-        Do Until t > 0.55
-            ListBox1.Items.Add(Math.Round(t, 2))
-            t = t + 0.01
-        Loop
-        ListBox1.Text = 0.49
-
-
-        i = 2
-        Do Until i > 10
-            ListBox2.Items.Add(i)
-            i = i + 1
-        Loop
-        i = 15
-        Do Until i > 50
-            ListBox2.Items.Add(i)
-            i = i + 5
-        Loop
-        ListBox2.Text = 10
+        RuinLists(ListBox1, ListBox2)
     End Sub
 
 

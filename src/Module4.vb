@@ -288,4 +288,38 @@ Module Module4
         q = New System.Drawing.Point(CInt(xo + sx), CInt(Boxh - (yo + sy)))
         g.DrawLine(NewPen, p, q)
     End Sub
+    ''' <summary>
+    ''' Fills the lists of 私の勝率 and 持ち点 that Form10 and Form12 share, with 0.49 and 10 selected.
+    ''' </summary>
+    Public Sub RuinLists(ByVal ListBox1 As System.Windows.Forms.ListBox, ByVal ListBox2 As System.Windows.Forms.ListBox)
+        Dim i As Integer
+        Dim t As Double
+
+        t = 0.1
+        Do Until t > 0.4
+            ' Rounding hides the error that builds up from adding 0.1 or 0.01 over and over.
+            ListBox1.Items.Add(Math.Round(t, 2))
+            t = t + 0.1
+        Loop
+        ListBox1.Items.Add(0.45)
+        t = 0.46
+        Do Until t > 0.55
+            ListBox1.Items.Add(Math.Round(t, 2))
+            t = t + 0.01
+        Loop
+        ListBox1.Text = 0.49
+
+
+        i = 2
+        Do Until i > 10
+            ListBox2.Items.Add(i)
+            i = i + 1
+        Loop
+        i = 15
+        Do Until i > 50
+            ListBox2.Items.Add(i)
+            i = i + 5
+        Loop
+        ListBox2.Text = 10
+    End Sub
 End Module

@@ -27,14 +27,20 @@ Public Class BinomialTests
         Return CDbl(l.Text.Substring(l.Text.IndexOf("＝") + 1))
     End Function
 
+    ''' <summary>Opens 正規近似 from the menu and runs it for N = 10, p = 0.5.</summary>
+    Private Shared Function Approximate() As Form7
+        CType(frm1, Form1).Button2.PerformClick()
+        Dim f As Form7 = frm7
+        f.ListBox1.Text = 0.5
+        f.ListBox2.Text = 10
+        f.Button1.PerformClick()
+        Return f
+    End Function
+
     <Fact>
     Sub NormalApproximationOfAClickedRange()
         RunMain(Sub()
-                    CType(frm1, Form1).Button2.PerformClick()
-                    Dim f As Form7 = frm7
-                    f.ListBox1.Text = 0.5
-                    f.ListBox2.Text = 10
-                    f.Button1.PerformClick()
+                    Dim f As Form7 = Approximate()
                     Click(f.PictureBox1, CInt(xo + 3 * UnitX), 100)
                     Click(f.PictureBox1, CInt(xo + 7 * UnitX), 100)
                     ' P(3 <= X <= 7) for N = 10, p = 0.5 is 912/1024; the normal curve gives 0.886.
@@ -46,11 +52,7 @@ Public Class BinomialTests
     <Fact>
     Sub RangeNeedsTwoClicksInEitherOrderAndStaysOnTheAxis()
         RunMain(Sub()
-                    CType(frm1, Form1).Button2.PerformClick()
-                    Dim f As Form7 = frm7
-                    f.ListBox1.Text = 0.5
-                    f.ListBox2.Text = 10
-                    f.Button1.PerformClick()
+                    Dim f As Form7 = Approximate()
                     Click(f.PictureBox1, CInt(xo + 5 * UnitX), 100)
                     Assert.Equal("", f.Label4.Text)
                     Click(f.PictureBox1, CInt(xo + 5 * UnitX), 100)

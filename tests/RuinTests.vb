@@ -94,4 +94,40 @@ Public Class RuinTests
                 End Sub)
     End Sub
 
+    Private Shared Function Search(ByVal win As Double, ByVal total As Integer) As Form12
+        CType(frm1, Form1).Button3.PerformClick()
+        CType(frm9, Form9).Button2.PerformClick()
+        Dim f As Form12 = frm12
+        f.ListBox1.Text = win
+        f.ListBox2.Text = total
+        f.Button1.PerformClick()
+        Return f
+    End Function
+
+    <Fact>
+    Sub EquilibriumSearchFindsTheFirstStartWithRuinAtMostAHalf()
+        RunMain(Sub()
+                    ' r = 0.55 / 0.45: R(16) = 0.562 and R(17) = 0.4606 for a total of 20.
+                    Dim f As Form12 = Search(0.45, 20)
+                    Assert.Contains("私の持ち点 = 17", f.Label4.Text)
+                    Assert.Contains("敵の持ち点 = 3", f.Label4.Text)
+                    Assert.Contains("私の破滅確率 = 0.4606", f.Label4.Text)
+                    frm9.Hide()
+                    f.Button2.PerformClick()
+                    Assert.True(frm9.Visible)
+                End Sub)
+    End Sub
+
+    <Fact>
+    Sub EquilibriumOfAFairGameIsTheMiddleAndALowRateHasNone()
+        RunMain(Sub()
+                    Dim f As Form12 = Search(0.5, 10)
+                    Assert.Contains("私の持ち点 = 5", f.Label4.Text)
+                    Assert.Contains("私の破滅確率 = 0.5", f.Label4.Text)
+                    f.ListBox1.Text = 0.1
+                    f.Button1.PerformClick()
+                    Assert.Equal("均衡点なし", f.Label4.Text)
+                End Sub)
+    End Sub
+
 End Class
