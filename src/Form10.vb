@@ -341,14 +341,6 @@ Public Class Form10
                 Call stickbox(g, Ssx, Ssy, Ssx2, sseh, brc)
             Next
 
-            ' Win rates use only the absorbed mass, divided by its sum. The guard avoids dividing
-            ' by zero before any mass is absorbed.
-            If totalss > 0 Or totalmp > 0 Then
-
-                Label6.Text = "私の勝率= " & Math.Round(totalmp / (totalmp + totalss), 3)
-                Label7.Text = "敵の勝率= " & Math.Round(totalss / (totalmp + totalss), 3)
-
-            End If
             ' The dialog blocks until it is closed, and only then is Ahead read as the number of
             ' steps for this round.
             frm11.BringToFront()
@@ -382,6 +374,14 @@ Public Class Form10
                 totalss = totalss + tventeki2(0)
                 totalmp = totalmp + tventeki2(2 * shoji)
             Next
+            ' Win rates use only the absorbed mass, divided by its sum. The guard avoids dividing
+            ' by zero before any mass is absorbed.
+            If totalss > 0 Or totalmp > 0 Then
+
+                Label6.Text = "私の勝率= " & Math.Round(totalmp / (totalmp + totalss), 3)
+                Label7.Text = "敵の勝率= " & Math.Round(totalss / (totalmp + totalss), 3)
+
+            End If
             totalrest = 0
 
 

@@ -86,7 +86,8 @@ Public Class RuinTests
                     Dim f As Form10 = OpenForm10()
                     f.ListBox1.Text = 0.45
                     f.ListBox2.Text = 3
-                    Spread(f, 1)
+                    ' 100 steps leave almost nothing in play, so the rates come from the only round.
+                    Assert.Equal(1, Spread(f, 100))
                     Dim r As Double = 0.55 / 0.45
                     Assert.Equal(Math.Round(1 / (1 + r ^ 3), 3), Shown(f.Label6))
                     Assert.True(Shown(f.Label6) < 0.5)
