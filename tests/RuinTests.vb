@@ -13,8 +13,7 @@ Public Class RuinTests
     <Fact>
     Sub GamblerScreenOpensTheSimulationAndTheEquilibriumSearch()
         RunMain(Sub()
-                    CType(frm1, Form1).Button3.PerformClick()
-                    CType(frm9, Form9).Button1.PerformClick()
+                    OpenForm10()
                     Assert.True(frm10.Visible)
                     CType(frm9, Form9).Button2.PerformClick()
                     Assert.True(frm12.Visible)
