@@ -144,6 +144,8 @@ Public Class Form7
 
         UnitY = Yl * 0.6 / y
 
+        ' Cleared first, so no probability above N is left from a run with a larger N.
+        ReDim Prob(100)
         Prob(0) = q ^ N
         For i = 1 To N
             y = 1

@@ -68,6 +68,14 @@ Public Class BinomialTests
                     Click(f.PictureBox1, CInt(xo + 7 * UnitX), 100)
                     Assert.Equal(exact, f.Label4.Text)
                     Assert.Equal(approx, f.Label5.Text)
+                    ' A run with a larger N first leaves nothing above N = 10 to add: P(8 <= X <= 10).
+                    f.ListBox2.Text = 30
+                    f.Button1.PerformClick()
+                    f.ListBox2.Text = 10
+                    f.Button1.PerformClick()
+                    Click(f.PictureBox1, CInt(xo + 8 * UnitX), 100)
+                    Click(f.PictureBox1, CInt(xo + 15 * UnitX), 100)
+                    Assert.Equal(Math.Round(56 / 1024, 4), Shown(f.Label4))
                 End Sub)
     End Sub
 
