@@ -202,8 +202,10 @@ Public Class Form10
             by = yo + total * uy
 
             g.FillRectangle(bs, bx, by, 2, 2)
-            ' Each step pauses 100 ms on the UI thread so the walk can be followed step by step.
+            ' Each step pauses 100 ms so the walk can be followed step by step; DoEvents then lets
+            ' the screen show the step and the buttons answer, so a long walk does not freeze it.
             System.Threading.Thread.Sleep(100)
+            Application.DoEvents()
 
             p = p + 1
         Loop

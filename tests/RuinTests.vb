@@ -37,7 +37,15 @@ Public Class RuinTests
                     f.ListBox1.Text = 0.45
                     f.ListBox2.Text = 2
                     MyGet = 99
+                    ' The window answers while the walk goes on: a timer ticks before it ends.
+                    Dim ticked As Boolean = False
+                    Dim other As New Timer()
+                    other.Interval = 20
+                    AddHandler other.Tick, Sub() ticked = ticked OrElse (MyGet > 0 AndAlso MyGet < 4)
+                    other.Start()
                     f.Button1.PerformClick()
+                    other.Dispose()
+                    Assert.True(ticked)
                     Assert.Contains(MyGet, New Integer() {0, 4})
                 End Sub)
     End Sub
