@@ -58,6 +58,7 @@ Public Class Form2
         ' ball is in flight.
         pos(0).x = 0 : pos(0).y = 0 : pos(0).Count = NsimCnt : pos(0).Cl = NsimCnt Mod 2
         Timer1.Enabled = True
+        gr.Dispose() : pen.Dispose() : fnt.Dispose() : brs.Dispose()
     End Sub
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

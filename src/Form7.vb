@@ -273,6 +273,10 @@ Public Class Form7
             ' Resetting makes the next click the first point of a new range.
             clickCnt = 0
         End If
+        g.Dispose()
+        pen1.Dispose()
+        f1.Dispose()
+        sb.Dispose()
 
     End Sub
 End Class

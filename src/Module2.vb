@@ -62,6 +62,7 @@ Module Module2
         Dim h1 As Integer = CInt(2.0 * r)
         Dim pen As New Pen(cl, 1)
         g.DrawEllipse(pen, x1, y1, w1, h1)
+        pen.Dispose()
     End Sub
     Sub circleFill(ByVal g As Graphics, ByVal x As Double, ByVal y As Double, ByVal r As Double, ByVal cl As Color)
         Dim x1 As Integer = CInt(x - r)
@@ -70,6 +71,7 @@ Module Module2
         Dim h1 As Integer = CInt(2.0 * r)
         Dim cbrh As New SolidBrush(cl)
         g.FillEllipse(cbrh, x1, y1, w1, h1)
+        cbrh.Dispose()
     End Sub
     ''' <summary>
     ''' Corners may come in either order; they are swapped so width and height are never negative.
@@ -80,6 +82,7 @@ Module Module2
         If (x1 < x2) Then xs = x1 : w = x2 - x1 Else xs = x2 : w = x1 - x2
         If (y1 < y2) Then ys = y1 : h = y2 - y1 Else ys = y2 : h = y1 - y2
         g.FillRectangle(brh, xs, ys, w, h)
+        brh.Dispose()
     End Sub
     Sub StickBox(ByVal g As Graphics, ByVal x1 As Integer, ByVal y1 As Integer, ByVal x2 As Integer, ByVal y2 As Integer, ByVal cl As Color)
         Dim pen As New Pen(cl)
@@ -87,6 +90,7 @@ Module Module2
         If (x1 < x2) Then xs = x1 : w = x2 - x1 Else xs = x2 : w = x1 - x2
         If (y1 < y2) Then ys = y1 : h = y2 - y1 Else ys = y2 : h = y1 - y2
         g.DrawRectangle(pen, xs, ys, w, h)
+        pen.Dispose()
     End Sub
 
 End Module
