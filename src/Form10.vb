@@ -81,11 +81,9 @@ Public Class Form10
         Dim brc As Color
         Dim r As System.Random
         Dim sep As Integer
-        Dim cbits As Object
 
         'まず描画オブジェクトを作成
-        cbits = PictureBox1
-        g = cbits.creategraphics
+        g = PictureBox1.CreateGraphics
 
 
         pp = New Pen(Color.Black, 1)
@@ -95,11 +93,11 @@ Public Class Form10
         '背景色でクリア
 
         r = New System.Random '新しい乱数の発生源
-        g.Clear(cbits.backcolor)
+        g.Clear(PictureBox1.BackColor)
 
 
-        Boxw = cbits.Width
-        Boxh = cbits.Height
+        Boxw = PictureBox1.Width
+        Boxh = PictureBox1.Height
 
         xo = 0.1 * Boxw
         yo = Boxh * 0.2
@@ -139,7 +137,7 @@ Public Class Form10
             ' When the trail reaches the bottom, the chart is cleared and the trail starts again
             ' from the top.
             If total * uy > yl Then
-                g.Clear(cbits.backcolor)
+                g.Clear(PictureBox1.BackColor)
 
                 pbx1 = New Point(xo, yo)
                 pbx2 = New Point(xo + Xl, yo)
@@ -240,11 +238,9 @@ Public Class Form10
         Dim shoji As Integer
         Dim xl2, yl2 As Double
         Dim Ssx, Ssy, Ssx2, sseh As Integer
-        Dim cbits As Object
 
         'まず描画オブジェクトを作成
-        cbits = PictureBox2
-        g = cbits.creategraphics
+        g = PictureBox2.CreateGraphics
 
         pp = New Pen(Color.Black, 1)
         sfont = New Font("MS UI Gothic", 12)
@@ -262,10 +258,10 @@ Public Class Form10
          "  " + vbLf + _
          "  " + vbLf + "  "
         '背景色でクリア
-        g.Clear(cbits.backcolor)
+        g.Clear(PictureBox2.BackColor)
 
-        Boxh = cbits.Height
-        Boxw = cbits.width
+        Boxh = PictureBox2.Height
+        Boxw = PictureBox2.Width
         xo = Boxw * 0.5
         yo = Boxh * 0.2
         xl = Boxw * 0.4
@@ -298,7 +294,7 @@ Public Class Form10
         Do While totalrest > 0.1 * totalpp
 
 
-            g.Clear(cbits.backcolor)
+            g.Clear(PictureBox2.BackColor)
 
 
             pbx1 = New Point(xo - xl, Boxh - yo)
