@@ -59,28 +59,23 @@ Public Class Form10
         'シミュレーションスタート
         Dim prob As Double
         Dim pbx1, pbx2 As System.Drawing.Point
-        Dim ans As Double
         Dim bx, by As Integer
         Dim total As Integer
 
-        Dim shoji, kounum As Integer
-        Dim p, bth As Integer
-        Dim t, a As Double
+        Dim shoji As Integer
+        Dim a As Double
 
         Dim txt As String
         Dim X, Y As Integer
 
-        Dim sppiter, tphead, thead As Integer
+        Dim sppiter As Integer
         Dim uy, ux As Double
 
-        Dim myprob2 As Double
         Dim pp As Pen
         Dim sfont As System.Drawing.Font                    '文字列に対応する変数を宣言
         Dim g As System.Drawing.Graphics                    '描画オブジェクトに対応する変数を宣言
         Dim bs As SolidBrush
-        Dim brc As Color
         Dim r As System.Random
-        Dim sep As Integer
 
         'まず描画オブジェクトを作成
         g = PictureBox1.CreateGraphics
@@ -105,10 +100,7 @@ Public Class Form10
         yl = Boxh * 0.6
 
         prob = ListBox1.Text
-        myprob2 = 1.0 - prob
         shoji = ListBox2.Text
-
-        kounum = shoji - 1
 
         ux = xl / 2.0 / shoji
         ' The fair case is handled apart because 1 - 2*prob would be zero.
@@ -125,7 +117,6 @@ Public Class Form10
         total = 10000
         Randomize()
 
-        p = 0
         pp = New Pen(Color.Black, 1)
         bs = New SolidBrush(Color.Blue)
         Do
@@ -204,8 +195,6 @@ Public Class Form10
             ' the screen show the step and the buttons answer, so a long walk does not freeze it.
             System.Threading.Thread.Sleep(100)
             Application.DoEvents()
-
-            p = p + 1
         Loop
 
     End Sub
@@ -227,16 +216,14 @@ Public Class Form10
 
         Dim bs As SolidBrush
 
-        Dim sep, kk As Integer
+        Dim sep As Integer
         Dim uprob As Double
         Dim pbx1, pbx2 As System.Drawing.Point
         Dim totalpp, totalmp, totalss, totalrest As Double
         Dim yo2, xo2 As Integer, txt As String
         Dim yuk As Double
-        Dim tcolo As Color
         Dim pph, ppt As Integer
         Dim shoji As Integer
-        Dim xl2, yl2 As Double
         Dim Ssx, Ssy, Ssx2, sseh As Integer
 
         'まず描画オブジェクトを作成
@@ -271,7 +258,6 @@ Public Class Form10
         uprob = ListBox1.Text
         yuk = 1 - uprob
         shoji = ListBox2.Text
-        kk = shoji - 1
 
         For sep = 0 To 200  '待ち合い行列を初期化
 

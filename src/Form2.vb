@@ -12,9 +12,6 @@ Public Class Form2
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim gr As System.Drawing.Graphics = PictureBox1.creategraphics
-        Dim pen As New System.Drawing.Pen(System.Drawing.Color.Black, 1)
-        Dim fnt As New System.Drawing.Font("MS UI Gothic", 12)
-        Dim brs As New SolidBrush(System.Drawing.Color.Blue)
         Dim b As Integer
 
         Label7.BackColor = Color.Black
@@ -58,7 +55,7 @@ Public Class Form2
         ' ball is in flight.
         pos(0).x = 0 : pos(0).y = 0 : pos(0).Count = NsimCnt : pos(0).Cl = NsimCnt Mod 2
         Timer1.Enabled = True
-        gr.Dispose() : pen.Dispose() : fnt.Dispose() : brs.Dispose()
+        gr.Dispose()
     End Sub
 
     Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -208,17 +208,10 @@ Public Class Form7
         Dim ProbSum As Double
         Dim col1 As Color
         Dim g As Graphics
-        Dim pen1 As Pen
-        Dim f1 As Font
-        Dim sb As SolidBrush
         Dim SigRoot, CurveHi As Double
         Dim p1, P2, xx, sumArea As Double
 
         g = sender.creategraphics
-
-        pen1 = New Pen(Color.Black, 1)
-        f1 = New Font("MS UI Gothic", 12)
-        sb = New SolidBrush(Color.Blue)
 
         clickCnt = clickCnt + 1
 
@@ -274,9 +267,6 @@ Public Class Form7
             clickCnt = 0
         End If
         g.Dispose()
-        pen1.Dispose()
-        f1.Dispose()
-        sb.Dispose()
 
     End Sub
 End Class
