@@ -76,7 +76,7 @@ Public Class Form7
               " "
         Label7.Text = str
 
-        g.Clear((PictureBox1.backcolor))
+        g.Clear(PictureBox1.backcolor)
 
         BoxH = PictureBox1.Height
         BoxW = PictureBox1.Width
@@ -166,8 +166,7 @@ Public Class Form7
             Sbot = BoxH - yo
             Skei = xo + (i + 0.5) * UnitX
             [Stop] = BoxH - (yo + Prob(i) * UnitY)
-            StickBox(g, CInt(Sink), CInt(Sbot), _
-                        CInt(Skei), CInt([Stop]), CType(col1, Color))
+            StickBox(g, Sink, Sbot, Skei, [Stop], col1)
         Next
 
         '正規分布によるグラフ描画
@@ -238,7 +237,7 @@ Public Class Form7
                 Sbot = BoxH - yo
                 Skei = xo + (i + 0.5) * UnitX
                 [Stop] = BoxH - (yo + Prob(i) * UnitY)
-                StickGraph(g, Sink, Sbot, Skei, [Stop], CType(col1, Color))
+                StickGraph(g, Sink, Sbot, Skei, [Stop], col1)
             Next
 
             ProbSum = 0
