@@ -46,7 +46,7 @@ Public Class Form7
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Dim y As Double
         Dim Xr, Yr As Integer
-        Dim i, Sink, Sbot, Skei, [Stop], Kimaru, j, k As Integer
+        Dim i, x1, y1, x2, y2, Kimaru, j, k As Integer
         Dim str As String
         Dim g As Graphics
         Dim pen1 As Pen
@@ -162,11 +162,11 @@ Public Class Form7
         For i = 0 To N
             ' Bar i spans i-0.5 to i+0.5, centred on tick i, matching the ±0.5 continuity
             ' correction in MouseDown.
-            Sink = xo + (i - 0.5) * UnitX
-            Sbot = BoxH - yo
-            Skei = xo + (i + 0.5) * UnitX
-            [Stop] = BoxH - (yo + Prob(i) * UnitY)
-            StickBox(g, Sink, Sbot, Skei, [Stop], col1)
+            x1 = xo + (i - 0.5) * UnitX
+            y1 = BoxH - yo
+            x2 = xo + (i + 0.5) * UnitX
+            y2 = BoxH - (yo + Prob(i) * UnitY)
+            StickBox(g, x1, y1, x2, y2, col1)
         Next
 
         '正規分布によるグラフ描画
@@ -202,7 +202,7 @@ Public Class Form7
     End Sub
 
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
-        Dim Sink, Sbot, Skei, [Stop] As Integer
+        Dim x1, y1, x2, y2 As Integer
         Dim i As Integer
         Dim ProbSum As Double
         Dim col1 As Color
@@ -233,11 +233,11 @@ Public Class Form7
             If xTo > UBound(Prob) Then xTo = UBound(Prob)
             col1 = Color.FromArgb(100, 255, 100, 255)
             For i = xFrom To xTo
-                Sink = xo + (i - 0.5) * UnitX
-                Sbot = BoxH - yo
-                Skei = xo + (i + 0.5) * UnitX
-                [Stop] = BoxH - (yo + Prob(i) * UnitY)
-                StickGraph(g, Sink, Sbot, Skei, [Stop], col1)
+                x1 = xo + (i - 0.5) * UnitX
+                y1 = BoxH - yo
+                x2 = xo + (i + 0.5) * UnitX
+                y2 = BoxH - (yo + Prob(i) * UnitY)
+                StickGraph(g, x1, y1, x2, y2, col1)
             Next
 
             ProbSum = 0
