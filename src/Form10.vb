@@ -68,7 +68,7 @@ Public Class Form10
         Dim txt As String
         Dim X, Y As Integer
 
-        Dim sppiter As Integer
+        Dim tick As Integer
         Dim uy, ux As Double
 
         Dim pp As Pen
@@ -163,9 +163,9 @@ Public Class Form10
 
                 pp = New Pen(Color.Black, 1)
 
-                For sppiter = 1 To 2 * shoji
-                    pbx1 = New Point(xo + sppiter * Ux, yo)
-                    pbx2 = New Point(xo + sppiter * Ux, yo - 3)
+                For tick = 1 To 2 * shoji
+                    pbx1 = New Point(xo + tick * Ux, yo)
+                    pbx2 = New Point(xo + tick * Ux, yo - 3)
                     g.DrawLine(pp, pbx1, pbx2)
                 Next
 
@@ -209,7 +209,7 @@ Public Class Form10
 
         ' The arrays hold indices 0 to 200. The largest listed score is 50, so indices up to
         ' 2*shoji stay inside them.
-        Dim tventeki(200), tventeki2(200), stventeki(200) As Double
+        Dim mass(200), nextMass(200), massShare(200) As Double
         Dim sfont As System.Drawing.Font                    '文字列に対応する変数を宣言
         Dim g As System.Drawing.Graphics                    '描画オブジェクトに対応する変数を宣言
 
@@ -219,12 +219,12 @@ Public Class Form10
         Dim sep As Integer
         Dim uprob As Double
         Dim pbx1, pbx2 As System.Drawing.Point
-        Dim totalpp, totalmp, totalss, totalrest As Double
+        Dim totalMass, myWinMass, enemyWinMass, totalrest As Double
         Dim yo2, xo2 As Integer, txt As String
         Dim yuk As Double
         Dim pph, ppt As Integer
         Dim shoji As Integer
-        Dim Ssx, Ssy, Ssx2, sseh As Integer
+        Dim x1, y1, x2, y2 As Integer
 
         'まず描画オブジェクトを作成
         g = PictureBox2.CreateGraphics
@@ -261,23 +261,23 @@ Public Class Form10
 
         For sep = 0 To 200  '待ち合い行列を初期化
 
-            tventeki(sep) = 0
-            tventeki2(sep) = 0
+            mass(sep) = 0
+            nextMass(sep) = 0
 
         Next
 
-        totalpp = 1000.0
+        totalMass = 1000.0
         ' All 1000 units start at the middle position, shoji.
-        tventeki(shoji) = totalpp
-        totalrest = totalpp
-        totalss = 0
-        totalmp = 0
+        mass(shoji) = totalMass
+        totalrest = totalMass
+        enemyWinMass = 0
+        myWinMass = 0
 
         pp = New Pen(Color.Black, 1)
         bs = New SolidBrush(Color.Blue)
         ' Stop once the mass still in play falls below 10% of the starting 1000, that is below
         ' 100.
-        Do While totalrest > 0.1 * totalpp
+        Do While totalrest > 0.1 * totalMass
 
 
             g.Clear(PictureBox2.BackColor)
@@ -305,7 +305,7 @@ Public Class Form10
             UnitX = xl / shoji
 
             For ppt = 0 To 2 * shoji
-                stventeki(ppt) = tventeki(ppt) / totalpp
+                massShare(ppt) = mass(ppt) / totalMass
             Next
 
             brc = Color.Black
@@ -316,13 +316,13 @@ Public Class Form10
                 ' Bars are centred on the starting score at xo, and UnitX = xl/shoji lets 2*shoji
                 ' positions span 2*xl. Example: a width of 661 gives xl 264.4, and shoji 10 gives
                 ' UnitX 26.44.
-                Ssx = xo + (pph - shoji) * UnitX - UnitX * 0.3
-                Ssy = Boxh - yo
-                Ssx2 = xo + (pph - shoji) * UnitX + UnitX * 0.3
+                x1 = xo + (pph - shoji) * UnitX - UnitX * 0.3
+                y1 = Boxh - yo
+                x2 = xo + (pph - shoji) * UnitX + UnitX * 0.3
                 ' UnitY equals yl, so a fraction of 1 fills the whole axis height. Bars grow
                 ' upward because the height is subtracted from Boxh.
-                sseh = Boxh - (yo + stventeki(pph) * UnitY)
-                Call stickbox(g, Ssx, Ssy, Ssx2, sseh, brc)
+                y2 = Boxh - (yo + massShare(pph) * UnitY)
+                Call stickbox(g, x1, y1, x2, y2, brc)
             Next
 
             ' The dialog blocks until it is closed, and only then is Ahead read as the number of
@@ -332,38 +332,38 @@ Public Class Form10
             For sep = 1 To Ahead
                 For ppt = 0 To 2 * shoji
 
-                    tventeki2(ppt) = 0
+                    nextMass(ppt) = 0
 
                 Next
 
                 ' Only inner positions spread. Positions 0 and 2*shoji absorb: mass that lands
-                ' there is counted once below, then drops out because tventeki2 is cleared on the
+                ' there is counted once below, then drops out because nextMass is cleared on the
                 ' next step.
                 For ppt = 1 To 2 * shoji - 1
 
-                    tventeki2(ppt - 1) = tventeki2(ppt - 1) + tventeki(ppt) * yuk
+                    nextMass(ppt - 1) = nextMass(ppt - 1) + mass(ppt) * yuk
 
-                    tventeki2(ppt + 1) = tventeki2(ppt + 1) + tventeki(ppt) * uprob
+                    nextMass(ppt + 1) = nextMass(ppt + 1) + mass(ppt) * uprob
 
                 Next
 
                 For ppt = 0 To 2 * shoji
 
-                    tventeki(ppt) = tventeki2(ppt)
+                    mass(ppt) = nextMass(ppt)
 
                 Next
 
                 ' Only mass that was just absorbed is added. The ends never spread, so no mass is
                 ' counted twice.
-                totalss = totalss + tventeki2(0)
-                totalmp = totalmp + tventeki2(2 * shoji)
+                enemyWinMass = enemyWinMass + nextMass(0)
+                myWinMass = myWinMass + nextMass(2 * shoji)
             Next
             ' Win rates use only the absorbed mass, divided by its sum. The guard avoids dividing
             ' by zero before any mass is absorbed.
-            If totalss > 0 Or totalmp > 0 Then
+            If enemyWinMass > 0 Or myWinMass > 0 Then
 
-                Label6.Text = "私の勝率= " & Math.Round(totalmp / (totalmp + totalss), 3)
-                Label7.Text = "敵の勝率= " & Math.Round(totalss / (totalmp + totalss), 3)
+                Label6.Text = "私の勝率= " & Math.Round(myWinMass / (myWinMass + enemyWinMass), 3)
+                Label7.Text = "敵の勝率= " & Math.Round(enemyWinMass / (myWinMass + enemyWinMass), 3)
 
             End If
             totalrest = 0
@@ -371,7 +371,7 @@ Public Class Form10
 
             For ppt = 1 To 2 * shoji - 1
 
-                totalrest = totalrest + tventeki(ppt)
+                totalrest = totalrest + mass(ppt)
             Next
 
         Loop
