@@ -96,23 +96,23 @@ Public Class Form10
 
         xo = 0.1 * Boxw
         yo = Boxh * 0.2
-        xl = Boxw * 0.8
-        yl = Boxh * 0.6
+        Xl = Boxw * 0.8
+        Yl = Boxh * 0.6
 
         prob = ListBox1.Text
         shoji = ListBox2.Text
 
-        ux = xl / 2.0 / shoji
+        ux = Xl / 2.0 / shoji
         ' The fair case is handled apart because 1 - 2*prob would be zero.
         If prob = 0.5 Then
-            uy = 10 * yl / (shoji * shoji)
+            uy = 10 * Yl / (shoji * shoji)
         Else
             ' The vertical step is scaled from the expected game length, shoji*shoji for a fair
             ' game and shoji/|1-2p| otherwise, so one screen holds about a tenth of it. Example:
             ' shoji 10 and p 0.5 give 100 expected steps, so 10 rows fit on a screen.
-            uy = 10 * yl / Math.Abs(shoji / (1 - 2 * prob))
+            uy = 10 * Yl / Math.Abs(shoji / (1 - 2 * prob))
         End If
-        myget = shoji
+        MyGet = shoji
         ' Starting total at 10000 makes the axes get drawn before the first step.
         total = 10000
         Randomize()
@@ -122,12 +122,12 @@ Public Class Form10
         Do
             ' A player is ruined when the score reaches 0 or twice the starting score; both
             ' players start with shoji.
-            If (myget <= 0 Or myget >= 2 * shoji) Then Exit Do
+            If (MyGet <= 0 Or MyGet >= 2 * shoji) Then Exit Do
 
 
             ' When the trail reaches the bottom, the chart is cleared and the trail starts again
             ' from the top.
-            If total * uy > yl Then
+            If total * uy > Yl Then
                 g.Clear(PictureBox1.BackColor)
 
                 pbx1 = New Point(xo, yo)
@@ -144,28 +144,28 @@ Public Class Form10
                 txt = "敵の破滅"
                 g.DrawString(txt, sfont, bs, X, Y)
 
-                pbx2 = New Point(xo, yo + yl)
+                pbx2 = New Point(xo, yo + Yl)
                 g.DrawLine(pp, pbx1, pbx2)
                 X = xo - xo * 0.5
-                Y = yo + yl + 3
+                Y = yo + Yl + 3
                 txt = "経過時間"
                 g.DrawString(txt, sfont, bs, X, Y)
 
-                pbx1 = New Point(xo + xl, yo)
-                pbx2 = New Point(xo + xl, yo + yl)
+                pbx1 = New Point(xo + Xl, yo)
+                pbx2 = New Point(xo + Xl, yo + Yl)
                 g.DrawLine(pp, pbx1, pbx2)
 
                 pp = New Pen(Color.Blue, 1)
 
-                pbx1 = New Point(xo + xl / 2, yo)
-                pbx2 = New Point(xo + xl / 2, yo + yl)
+                pbx1 = New Point(xo + Xl / 2, yo)
+                pbx2 = New Point(xo + Xl / 2, yo + Yl)
                 g.DrawLine(pp, pbx1, pbx2)
 
                 pp = New Pen(Color.Black, 1)
 
                 For tick = 1 To 2 * shoji
-                    pbx1 = New Point(xo + tick * Ux, yo)
-                    pbx2 = New Point(xo + tick * Ux, yo - 3)
+                    pbx1 = New Point(xo + tick * ux, yo)
+                    pbx2 = New Point(xo + tick * ux, yo - 3)
                     g.DrawLine(pp, pbx1, pbx2)
                 Next
 
@@ -177,17 +177,17 @@ Public Class Form10
 
             ' NextDouble returns a value in [0,1), so a win comes with probability prob.
             If a <= prob Then
-                myget = myget + 1
+                MyGet = MyGet + 1
 
             Else
-                myget = myget - 1
+                MyGet = MyGet - 1
             End If
 
             total = total + 1
 
-            ' ux = xl/2/shoji maps scores 0 to 2*shoji onto width xl. Example: a width of 538
-            ' gives xl 430.4, and shoji 10 gives ux 21.52.
-            bx = xo + myget * ux
+            ' ux = Xl/2/shoji maps scores 0 to 2*shoji onto width Xl. Example: a width of 538
+            ' gives Xl 430.4, and shoji 10 gives ux 21.52.
+            bx = xo + MyGet * ux
             by = yo + total * uy
 
             g.FillRectangle(bs, bx, by, 2, 2)
@@ -251,8 +251,8 @@ Public Class Form10
         Boxw = PictureBox2.Width
         xo = Boxw * 0.5
         yo = Boxh * 0.2
-        xl = Boxw * 0.4
-        yl = Boxh * 0.6
+        Xl = Boxw * 0.4
+        Yl = Boxh * 0.6
 
 
         uprob = ListBox1.Text
@@ -283,26 +283,26 @@ Public Class Form10
             g.Clear(PictureBox2.BackColor)
 
 
-            pbx1 = New Point(xo - xl, Boxh - yo)
-            pbx2 = New Point(xo + xl, Boxh - yo)
+            pbx1 = New Point(xo - Xl, Boxh - yo)
+            pbx2 = New Point(xo + Xl, Boxh - yo)
             g.DrawLine(pp, pbx1, pbx2)
-            xo2 = (xo + xl) - xl * 0.8
+            xo2 = (xo + Xl) - Xl * 0.8
             yo2 = Boxh - (yo) + 10
             txt = "存在位置"
             g.DrawString(txt, sfont, bs, xo2, yo2)
 
 
             pbx1 = New Point(xo, Boxh - yo)
-            pbx2 = New Point(xo, Boxh - (yo + yl))
+            pbx2 = New Point(xo, Boxh - (yo + Yl))
             g.DrawLine(pp, pbx1, pbx2)
             xo2 = (xo)
-            yo2 = Boxh - (yo + yl) - 15
+            yo2 = Boxh - (yo + Yl) - 15
             txt = "存在確率"
             g.DrawString(txt, sfont, bs, xo2, yo2)
 
 
-            UnitY = yl
-            UnitX = xl / shoji
+            UnitY = Yl
+            UnitX = Xl / shoji
 
             For ppt = 0 To 2 * shoji
                 massShare(ppt) = mass(ppt) / totalMass
@@ -313,16 +313,16 @@ Public Class Form10
             For pph = 0 To 2 * shoji
 
 
-                ' Bars are centred on the starting score at xo, and UnitX = xl/shoji lets 2*shoji
-                ' positions span 2*xl. Example: a width of 661 gives xl 264.4, and shoji 10 gives
+                ' Bars are centred on the starting score at xo, and UnitX = Xl/shoji lets 2*shoji
+                ' positions span 2*Xl. Example: a width of 661 gives Xl 264.4, and shoji 10 gives
                 ' UnitX 26.44.
                 x1 = xo + (pph - shoji) * UnitX - UnitX * 0.3
                 y1 = Boxh - yo
                 x2 = xo + (pph - shoji) * UnitX + UnitX * 0.3
-                ' UnitY equals yl, so a fraction of 1 fills the whole axis height. Bars grow
+                ' UnitY equals Yl, so a fraction of 1 fills the whole axis height. Bars grow
                 ' upward because the height is subtracted from Boxh.
                 y2 = Boxh - (yo + massShare(pph) * UnitY)
-                Call stickbox(g, x1, y1, x2, y2, brc)
+                Call StickBox(g, x1, y1, x2, y2, brc)
             Next
 
             ' The dialog blocks until it is closed, and only then is Ahead read as the number of

@@ -11,7 +11,7 @@ Public Class Form2
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim gr As System.Drawing.Graphics = PictureBox1.creategraphics
+        Dim gr As System.Drawing.Graphics = PictureBox1.CreateGraphics
         Dim b As Integer
 
         Label7.BackColor = Color.Black
@@ -27,7 +27,7 @@ Public Class Form2
               + "  " + vbLf _
               + "  "
 
-        gr.Clear(PictureBox1.backcolor)
+        gr.Clear(PictureBox1.BackColor)
         Boxh = PictureBox1.Height
         Boxw = PictureBox1.Width
         xo = Boxw * 0.1
@@ -108,13 +108,13 @@ Public Class Form2
         Dim gr As System.Drawing.Graphics
         Dim brs As SolidBrush
 
-        gr = PictureBox1.creategraphics
+        gr = PictureBox1.CreateGraphics
         pen = New System.Drawing.Pen(System.Drawing.Color.Black)
         fnt = New System.Drawing.Font("MS UI Gothic", 12)
         brs = New SolidBrush(System.Drawing.Color.Blue)
 
         ' The whole board is cleared and redrawn on every tick.
-        gr.Clear(PictureBox1.backcolor)
+        gr.Clear(PictureBox1.BackColor)
         Boxh = PictureBox1.Height : Boxw = PictureBox1.Width
         xo = Boxw * 0.1 : yo = Boxh * 0.1 : Xl = Boxw * 0.8 : Yl = Boxh * 0.8
 
@@ -175,7 +175,7 @@ Public Class Form2
 
         If NsimCnt > 0 And NsimCnt Mod 10 = 0 Then 'シミュレーション回数10回ごとに分布描画
             '<<分布描画　このプログラムではN<=20と仮定 >>
-            gr = PictureBox2.creategraphics : gr.Clear(PictureBox2.backcolor)
+            gr = PictureBox2.CreateGraphics : gr.Clear(PictureBox2.BackColor)
             ReDim fx(30) : Boxh0 = PictureBox2.Height : Boxw0 = PictureBox2.Width
             x0 = Boxw0 * 0.1 : Xl0 = Boxw0 * 0.8 : Yl0 = Boxh0 * 0.7 : y0 = Boxh0 * 0.2
             If N <= 10 Then UnitX0 = Xl0 / 10 Else UnitX0 = Xl0 / N

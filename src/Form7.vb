@@ -53,10 +53,10 @@ Public Class Form7
         Dim f1 As Font
         Dim sb As SolidBrush
         Dim ptStart, ptEnd As Point
-        Dim sigRoot, fx, xx As Double
+        Dim SigRoot, fx, xx As Double
         Dim col1 As Color
 
-        g = PictureBox1.creategraphics
+        g = PictureBox1.CreateGraphics
 
         pen1 = New Pen(Color.Black, 1)
         f1 = New Font("MS UI Gothic", 12)
@@ -76,14 +76,14 @@ Public Class Form7
               " "
         Label7.Text = str
 
-        g.Clear(PictureBox1.backcolor)
+        g.Clear(PictureBox1.BackColor)
 
-        BoxH = PictureBox1.Height
-        BoxW = PictureBox1.Width
-        xo = BoxW * 0.1
-        yo = BoxH * 0.1
-        Xl = BoxW * 0.8
-        Yl = BoxH * 0.8
+        Boxh = PictureBox1.Height
+        Boxw = PictureBox1.Width
+        xo = Boxw * 0.1
+        yo = Boxh * 0.1
+        Xl = Boxw * 0.8
+        Yl = Boxh * 0.8
         p = ListBox1.Text
         q = 1.0 - p
         N = ListBox2.Text
@@ -105,29 +105,29 @@ Public Class Form7
         pen1 = New Pen(Color.Black, 1)
 
         'X軸描画
-        ptStart = New Point(xo, BoxH - yo)
-        ptEnd = New Point(xo + Xl, BoxH - yo)
+        ptStart = New Point(xo, Boxh - yo)
+        ptEnd = New Point(xo + Xl, Boxh - yo)
         g.DrawLine(pen1, ptStart, ptEnd)
 
         'X軸値
         pen1 = New Pen(Color.Black)
         sb = New SolidBrush(Color.Blue)
         For i = 0 To k Step 5
-            ptStart = New Point(xo + i * UnitX, BoxH - yo)
-            ptEnd = New Point(xo + i * UnitX, BoxH - (yo - 5))
+            ptStart = New Point(xo + i * UnitX, Boxh - yo)
+            ptEnd = New Point(xo + i * UnitX, Boxh - (yo - 5))
             g.DrawLine(pen1, ptStart, ptEnd)
             Xr = xo + i * UnitX - 7
-            Yr = BoxH - (yo - 6)
+            Yr = Boxh - (yo - 6)
             str = CType(i, String)
             g.DrawString(str, f1, sb, Xr, Yr)
         Next
 
-        ptStart = New Point(xo, BoxH - yo)
-        ptEnd = New Point(xo, BoxH - (yo + Yl))
+        ptStart = New Point(xo, Boxh - yo)
+        ptEnd = New Point(xo, Boxh - (yo + Yl))
         g.DrawLine(pen1, ptStart, ptEnd)
 
         Xr = xo - 10
-        Yr = BoxH - (yo + Yl + 20)
+        Yr = Boxh - (yo + Yl + 20)
         str = "確率"
         g.DrawString(str, f1, sb, Xr, Yr)
 
@@ -163,9 +163,9 @@ Public Class Form7
             ' Bar i spans i-0.5 to i+0.5, centred on tick i, matching the ±0.5 continuity
             ' correction in MouseDown.
             x1 = xo + (i - 0.5) * UnitX
-            y1 = BoxH - yo
+            y1 = Boxh - yo
             x2 = xo + (i + 0.5) * UnitX
-            y2 = BoxH - (yo + Prob(i) * UnitY)
+            y2 = Boxh - (yo + Prob(i) * UnitY)
             StickBox(g, x1, y1, x2, y2, col1)
         Next
 
@@ -181,12 +181,12 @@ Public Class Form7
         xx = -3.0 * sig
         fx = SigRoot * Math.Exp(-xx * xx / (2.0 * sig * sig))
         ptEnd = New Point(xo + (myu + xx) * UnitX, _
-                          BoxH - (yo + fx * UnitY))
+                          Boxh - (yo + fx * UnitY))
 
         For xx = -3.0 * sig + Dx To 3.0 * sig Step Dx
             fx = SigRoot * Math.Exp(-xx * xx / (2.0 * sig * sig))
             ptStart = New Point(xo + (myu + xx) * UnitX, _
-                                BoxH - (yo + fx * UnitY))
+                                Boxh - (yo + fx * UnitY))
             g.DrawLine(pen1, ptEnd, ptStart)
             ptEnd = ptStart
         Next
@@ -210,7 +210,7 @@ Public Class Form7
         Dim SigRoot, CurveHi As Double
         Dim p1, P2, xx, sumArea As Double
 
-        g = sender.creategraphics
+        g = sender.CreateGraphics
 
         clickCnt = clickCnt + 1
 
@@ -234,9 +234,9 @@ Public Class Form7
             col1 = Color.FromArgb(100, 255, 100, 255)
             For i = xFrom To xTo
                 x1 = xo + (i - 0.5) * UnitX
-                y1 = BoxH - yo
+                y1 = Boxh - yo
                 x2 = xo + (i + 0.5) * UnitX
-                y2 = BoxH - (yo + Prob(i) * UnitY)
+                y2 = Boxh - (yo + Prob(i) * UnitY)
                 StickGraph(g, x1, y1, x2, y2, col1)
             Next
 
